@@ -1,0 +1,42 @@
+Module ModuleSearch
+
+    Public gstrPath As String
+    Public gstrFound As String
+    Public strSnils As String
+
+
+    Public Position As Integer
+    Sub SearchSnils(ByVal strLine)
+        Dim strSnilsArray As String                 ' Сюда попадает выделенная строка по длине и шаблону
+        Dim blnChar As Boolean
+        Dim lonQty, i As Integer                    ' Длина проверяемой строки и переменная цикла
+        lonQty = Len(strLine)
+        If lonQty > 0 Then
+            For i = 1 To lonQty
+                ' Near the line end Mid returns fewer than 14 characters, so Like fails there; the
+                ' first match found ends the scan.
+                strSnilsArray = Mid(strLine, i, 14)
+                blnChar = strSnilsArray Like "###-###-### ##"
+                If blnChar Then
+                    strSnils = strSnilsArray
+                    Exit For
+                Else
+                    strSnils = Nothing
+                End If
+            Next
+        Else
+            strSnils = Nothing
+        End If
+    End Sub
+
+    Function SearchDoubleNum(ByVal strLineSearch As String, ByVal strSnils As String) As Boolean
+        ' InStr gives a 1-based start, or 0 when absent; Position keeps the last result.
+        Position = InStr(strLineSearch, strSnils)
+        If Position <> 0 Then
+            Return True
+        Else
+            Return False
+        End If
+    End Function
+
+End Module

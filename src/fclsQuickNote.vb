@@ -1,0 +1,27 @@
+Public Class fclsQuickNote
+
+    Private Sub fclsQuickNote_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "Просмотр файла " & gstrPath
+        Try
+            Dim intCodePage As Integer
+            ' Checked means DOS Cyrillic (code page 866), otherwise Windows Cyrillic (1251).
+            If fclsCheck.tsbFormat.Checked Then
+                intCodePage = 866
+            Else
+                intCodePage = 1251
+            End If
+            Dim streamOpen As New IO.StreamReader(gstrPath, System.Text.Encoding.GetEncoding(intCodePage))
+            rtbQuickNote.Text = streamOpen.ReadToEnd()
+            ' 14 is the length of a number in the ###-###-### ## pattern.
+            rtbQuickNote.Select(rtbQuickNote.Find(gstrFound), 14)
+            streamOpen.Close()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub rtbQuickNote_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rtbQuickNote.MouseDown
+        ' Clicking restores the highlight.
+        rtbQuickNote.Select(rtbQuickNote.Find(gstrFound), 14)
+    End Sub
+End Class
