@@ -26,7 +26,7 @@ Public Class fclsCheck
     End Sub
 
     Private Sub btnCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheck.Click
-        If strFolder Is Nothing Then
+        If strFolder = Nothing Then
             MessageBox.Show("Выберите папку с файлами!", "Каталог не выбран!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             btnFolder.Focus()
             Exit Sub
