@@ -1,3 +1,6 @@
+' The forms share one display and the search module's state, so tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Drives the program's forms the way a user does, on a thread of its own for each test: My.Forms
 ' hands every thread a new main form.
 Friend Module Ui
@@ -7,11 +10,12 @@ Friend Module Ui
         Return String.Format("PFR-700-Y-2010-ORG-075-001-000001-DCK-0000{0}-DPT-000000-DCK-00001.XML", n)
     End Function
 
-    Function NewFolder(ParamArray packs() As String) As String
+    ' A new folder with the files named in packs, each followed by its text in that code page.
+    Function NewFolder(codePage As Integer, ParamArray packs() As String) As String
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
         For i = 0 To packs.Length - 1 Step 2
-            File.WriteAllText(Path.Combine(folder, packs(i)), packs(i + 1), Text.Encoding.GetEncoding(1251))
+            File.WriteAllText(Path.Combine(folder, packs(i)), packs(i + 1), Text.Encoding.GetEncoding(codePage))
         Next
         Return folder
     End Function
@@ -60,6 +64,12 @@ Friend Module Ui
         timer.Stop()
         Return found
     End Function
+
+    ' Raises a mouse event of control's own (such as "OnMouseDoubleClick") at point.
+    Sub Mouse(control As Control, handler As String, point As Drawing.Point)
+        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(control, {New MouseEventArgs(MouseButtons.Left, 1, point.X, point.Y, 0)})
+    End Sub
 
     ' The list in name order: GetFiles gives the packs in the order of the file system.
     Function Listed(form As fclsCheck) As String()
