@@ -10,11 +10,13 @@ Public Class fclsQuickNote
             Else
                 intCodePage = 1251
             End If
-            Dim streamOpen As New IO.StreamReader(gstrPath, System.Text.Encoding.GetEncoding(intCodePage))
-            rtbQuickNote.Text = streamOpen.ReadToEnd()
-            ' 14 is the length of a number in the ###-###-### ## pattern.
-            rtbQuickNote.Select(rtbQuickNote.Find(gstrFound), 14)
-            streamOpen.Close()
+            Using streamOpen As New IO.StreamReader(gstrPath, System.Text.Encoding.GetEncoding(intCodePage))
+                rtbQuickNote.Text = streamOpen.ReadToEnd()
+                ' 14 is the length of a number in the ###-###-### ## pattern; Find gives -1 when the
+                ' pack no longer holds the number, and then nothing is selected.
+                Dim intFound As Integer = rtbQuickNote.Find(gstrFound)
+                If intFound >= 0 Then rtbQuickNote.Select(intFound, 14)
+            End Using
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -22,6 +24,7 @@ Public Class fclsQuickNote
 
     Private Sub rtbQuickNote_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rtbQuickNote.MouseDown
         ' Clicking restores the highlight.
-        rtbQuickNote.Select(rtbQuickNote.Find(gstrFound), 14)
+        Dim intFound As Integer = rtbQuickNote.Find(gstrFound)
+        If intFound >= 0 Then rtbQuickNote.Select(intFound, 14)
     End Sub
 End Class

@@ -78,19 +78,29 @@ Public Class JobTests
                 MessageOf(form.btnCheck)
                 form.lstDoubleNum.SelectedIndex = 1
                 Dim text As String = Nothing, selectedOnOpen As String = Nothing, selectedOnClick As String = Nothing
-                ModalOf(Sub() Mouse(form.lstDoubleNum, "OnMouseDoubleClick", form.lstDoubleNum.GetItemRectangle(1).Location),
-                        Sub(viewer)
-                            Dim note = CType(viewer, fclsQuickNote).rtbQuickNote
-                            text = note.Text
-                            selectedOnOpen = note.SelectedText
-                            note.Select(0, 0)
-                            Mouse(note, "OnMouseDown", New Drawing.Point(1, 1))
-                            selectedOnClick = note.SelectedText
-                            viewer.Close()
-                        End Sub)
+                Dim openSecond =
+                    Sub() ModalOf(Sub() Mouse(form.lstDoubleNum, "OnMouseDoubleClick", form.lstDoubleNum.GetItemRectangle(1).Location),
+                                  Sub(viewer)
+                                      Dim note = CType(viewer, fclsQuickNote).rtbQuickNote
+                                      text = note.Text
+                                      selectedOnOpen = note.SelectedText
+                                      note.Select(0, 0)
+                                      Mouse(note, "OnMouseDown", New Drawing.Point(1, 1))
+                                      selectedOnClick = note.SelectedText
+                                      viewer.Close()
+                                  End Sub)
+                openSecond()
                 Assert.Contains("Петров", text)
                 Assert.Equal("123-456-789 01", selectedOnOpen)
                 Assert.Equal("123-456-789 01", selectedOnClick)
+                ' A pack changed since the search no longer holds the number: it opens with nothing
+                ' selected, and a click in it does not fail.
+                For Each changed In Directory.GetFiles(folder)
+                    File.WriteAllText(changed, "<Snils>123-456-789 99</Snils>")
+                Next
+                openSecond()
+                Assert.Equal("<Snils>123-456-789 99</Snils>", text)
+                Assert.Equal("", selectedOnOpen)
                 Dim below = New Drawing.Point(1, form.lstDoubleNum.ClientSize.Height - 2)
                 Assert.Null(ModalOf(Sub() Mouse(form.lstDoubleNum, "OnMouseDoubleClick", below)))
             End Sub)
