@@ -35,6 +35,9 @@ Public Class fclsCheck
         If Not IO.Directory.Exists(strFolder) Then
             Exit Sub
         End If
+        ' Declared outside Try so that Finally closes a pack left open when a read fails.
+        Dim myStreamReader As IO.StreamReader = Nothing
+        Dim myStreamReaderAdditional As IO.StreamReader = Nothing
         Try
             Dim myFolder As New IO.DirectoryInfo(strFolder)
             Dim myFileSystemInfoArray = myFolder.GetFiles
@@ -79,10 +82,8 @@ Public Class fclsCheck
                 Exit Sub
             End If
             Dim k As Long
-            Dim myStreamReader As IO.StreamReader
             Dim FileString As String
             Dim l As Long
-            Dim myStreamReaderAdditional As IO.StreamReader
             Dim FileStringAdditional As String
             Dim PackPath As IO.FileInfo
             Dim PackPathAdditional As IO.FileInfo
@@ -140,6 +141,9 @@ Public Class fclsCheck
             List = Nothing ' Обнуляем массив проверенных файлов
         Catch ex As Exception
             MessageBox.Show("Произошла ошибка:   " & ex.Message, "Ошибка!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Finally
+            If Not myStreamReader Is Nothing Then myStreamReader.Close()
+            If Not myStreamReaderAdditional Is Nothing Then myStreamReaderAdditional.Close()
         End Try
     End Sub
 
