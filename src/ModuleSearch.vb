@@ -7,7 +7,7 @@ Module ModuleSearch
 
     Public Position As Integer
     Sub SearchSnils(ByVal strLine)
-        Dim strSnilsArray As String                 ' Сюда попадает выделенная строка по длине и шаблону
+        Dim strFragment As String                   ' Сюда попадает выделенная строка по длине и шаблону
         Dim blnChar As Boolean
         Dim lonQty, i As Integer                    ' Длина проверяемой строки и переменная цикла
         lonQty = Len(strLine)
@@ -15,10 +15,10 @@ Module ModuleSearch
             For i = 1 To lonQty
                 ' Near the line end Mid returns fewer than 14 characters, so Like fails there; the
                 ' first match found ends the scan.
-                strSnilsArray = Mid(strLine, i, 14)
-                blnChar = strSnilsArray Like "###-###-### ##"
+                strFragment = Mid(strLine, i, 14)
+                blnChar = strFragment Like "###-###-### ##"
                 If blnChar Then
-                    strSnils = strSnilsArray
+                    strSnils = strFragment
                     Exit For
                 Else
                     strSnils = Nothing

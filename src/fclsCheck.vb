@@ -209,7 +209,7 @@ Public Class fclsCheck
         Dim intListNum As Integer
         Dim intStart As Integer
         Dim Pack As String
-        Dim PackToExcel As String
+        Dim PackName As String
         Pack = lstDoubleNum.SelectedItem
         ' Each item is a 14-character number, then the 10 spaces of strBlank, then the file name,
         ' so the name starts at character 10 + 15 = 25. The 68 characters taken match the length
@@ -218,8 +218,8 @@ Public Class fclsCheck
         ' A double-click below the last item gives a negative index, and nothing is opened.
         intListNum = sender.IndexFromPoint(pPoint)
         If intListNum >= 0 Then
-            PackToExcel = Mid(Pack, intStart, 68)
-            gstrPath = strFolder & "\" & PackToExcel
+            PackName = Mid(Pack, intStart, 68)
+            gstrPath = strFolder & "\" & PackName
             gstrFound = Strings.Left(Pack, 14)
             fclsQuickNote.MdiParent = Me.MdiParent
             fclsQuickNote.ShowDialog()
