@@ -251,7 +251,7 @@ Public Class fclsCheck
     End Sub
 
     Private Sub picCalcExperience_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCalcExperience.Click
-        Process.Start(String.Format("http://tools-site.example/load/1-1-0-5"))
+        Process.Start("http://tools-site.example/load/1-1-0-5")
     End Sub
 
     Private Sub fclsCheck_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
