@@ -56,7 +56,7 @@ Public Class fclsCheck
                 Exit Sub
             End If
             For j = 0 To myFileSystemInfoArray.GetUpperBound(0)
-                FileProp = New IO.FileInfo(myFileSystemInfoArray(j).FullName)
+                FileProp = myFileSystemInfoArray(j)
                 strName = FileProp.Name
                 If tsbFormat.Checked Then
                     ' Eight digits, a dot, three digits.
@@ -85,8 +85,6 @@ Public Class fclsCheck
             Dim FileString As String
             Dim l As Long
             Dim FileStringAdditional As String
-            Dim PackPath As IO.FileInfo
-            Dim PackPathAdditional As IO.FileInfo
             Dim ItemIndex As Integer
             Dim Progress As Integer
             For k = 0 To List.GetUpperBound(0)
@@ -109,19 +107,15 @@ Public Class fclsCheck
                             Do
                                 FileStringAdditional = myStreamReaderAdditional.ReadLine
                                 If SearchDoubleNum(FileStringAdditional, strSnils) Then
-                                    PackPath = New IO.FileInfo(List(k).Name)
                                     ' The first pack is added only once, even when the number
                                     ' turns up in several later packs.
-                                    ItemIndex = lstDoubleNum.Items.IndexOf(strSnils & strBlank & PackPath.Name)
+                                    ItemIndex = lstDoubleNum.Items.IndexOf(strSnils & strBlank & List(k).Name)
                                     If ItemIndex < 0 Then
-                                        lstDoubleNum.Items.Add(strSnils & strBlank & PackPath.Name)
-                                        PackPath = Nothing
+                                        lstDoubleNum.Items.Add(strSnils & strBlank & List(k).Name)
                                     End If
-                                    PackPathAdditional = New IO.FileInfo(List(l).Name)
                                     ' The same 14 characters are read back with Left when the item
                                     ' is double-clicked.
-                                    lstDoubleNum.Items.Add(Mid(FileStringAdditional, Position, 14) & strBlank & PackPathAdditional.Name)
-                                    PackPathAdditional = Nothing
+                                    lstDoubleNum.Items.Add(Mid(FileStringAdditional, Position, 14) & strBlank & List(l).Name)
                                     Exit Do
                                 End If
                             Loop Until FileStringAdditional Is Nothing
